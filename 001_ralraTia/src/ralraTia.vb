@@ -62,7 +62,7 @@ Public Class ralraTia
             End If
         ElseIf e.KeyChar = "-" And PositiveOnly Then
             e.Handled = True
-        ElseIf e.KeyChar = "-" And (InStr(Text, "-") > 1 Or SelectionStart > 0) Then
+        ElseIf e.KeyChar = "-" And (InStr(Text, "-") > 0 Or SelectionStart > 0) Then
             e.Handled = True
         ElseIf Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar) And InStr(".-", e.KeyChar) = 0 Then
             e.Handled = True
